@@ -4,7 +4,7 @@ Imports System.Web.UI.WebControls
 Imports System.Web.UI.HtmlControls
 Imports Cylaza.Mediware.CAS.Domain
 
-Class PharmacyStore_StoreItemSearch
+Public Class PharmacyStore_StoreItemSearch
     Inherits System.Web.UI.Page
 
     Protected WithEvents Head1 As Global.System.Web.UI.HtmlControls.HtmlHead

@@ -8,6 +8,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class pharmacystore_storeitemsearch_aspx
         Inherits Global.PharmacyStore_StoreItemSearch
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -1065,7 +1066,7 @@ Namespace ASP
             UpdatePanel1 = ctrl
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control9))
             ctrl.ID = "UpdatePanel1"
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 100%;")
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "height: 100%;")
             Return ctrl
         End Function
 
