@@ -36,6 +36,25 @@ Public Class PageClient
         Return Send(Site & PagePath, fields)
     End Function
 
+    ' Clicks Search with the fields given as name, value pairs, and the criteria not given empty; returns Items().
+    Public Function Search(ByVal ParamArray namesAndValues() As String) As String()
+        Dim changes As New Dictionary(Of String, String)
+        For Each name As String In {"txtItemName", "txtCategory", "hidCateory", "txtGroup", "hidGroup", "txtRackName", "hidRack"}
+            changes(name) = ""
+        Next
+        For i As Integer = 0 To namesAndValues.Length - 1 Step 2
+            changes(namesAndValues(i)) = namesAndValues(i + 1)
+        Next
+        PostBack("btnSearch", "", changes)
+        Return Items()
+    End Function
+
+    ' The items that the grid lists, by description; a highlighted one ends in " *".
+    Public Function Items() As String()
+        Return (From row As Match In Regex.Matches(Html, "<tr([^>]*)>(?:(?!</tr>).)*?hidItname""[^>]*value=""([^""]*)""", RegexOptions.Singleline)
+                Select WebUtility.HtmlDecode(row.Groups(2).Value) & If(row.Groups(1).Value.Contains("DarkSeaGreen"), " *", "")).ToArray()
+    End Function
+
     Private Function Send(ByVal url As String, ByVal fields As Dictionary(Of String, String)) As String
         Response = _client.PostAsync(url, New FormUrlEncodedContent(fields)).Result
         Html = Response.Content.ReadAsStringAsync().Result
