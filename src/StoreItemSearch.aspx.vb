@@ -71,6 +71,7 @@ Public Class PharmacyStore_StoreItemSearch
     End Sub
     Protected Sub grdItemwiseSearch_PageIndexChanging(sender As Object, e As GridViewPageEventArgs) Handles grdItemwiseSearch.PageIndexChanging
         grdItemwiseSearch.PageIndex = e.NewPageIndex
+        txtPageNo.Value = e.NewPageIndex + 1
         GetData()
     End Sub
     Sub GetData()

@@ -69,4 +69,20 @@ Public Class SearchTests
         Assert.DoesNotContain("<form", sheet)
     End Sub
 
+    <Fact>
+    Public Sub ShowsThePageClickedOrTypedBeforeSearch()
+        Dim data As New StoreData()
+        For i As Integer = 1 To 20
+            data.AddItem("Item " & i.ToString("00"))
+        Next
+        Dim secondPage As String() = {"Item 16", "Item 17", "Item 18", "Item 19", "Item 20"}
+        Dim browser As New PageClient()
+        browser.SignIn(data.Store)
+        Assert.Equal(15, browser.Search("txtItemName", "item").Length)
+        browser.PostBack("grdItemwiseSearch", "Page$2")
+        Assert.Equal(secondPage, browser.Items())
+        browser.Open(PageClient.PagePath)
+        Assert.Equal(secondPage, browser.Search("txtItemName", "item", "txtPageNo", "2"))
+    End Sub
+
 End Class
