@@ -39,6 +39,7 @@ Public Class PharmacyStore_StoreItemSearch
 
     Private _dtBatch As New DataTable
     Private _genfun As New GenFunction
+    Private strStore As String
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             _genfun.CheckSession()
@@ -78,7 +79,6 @@ Public Class PharmacyStore_StoreItemSearch
         Dim _objbo As New ItemWiseSearchBLL
         Dim condition As String = ""
         Dim dt As New DataTable
-        Dim strStore As String
         Dim rowPageSize, totCount As Integer
         Try
             If Len(Trim(txtItemName.Value.Trim)) > 0 Then
@@ -150,12 +150,12 @@ Public Class PharmacyStore_StoreItemSearch
             Dim dt1 As DataTable
             Dim strFromdate, ItemCode, todate As String
             If e.Row.RowType = DataControlRowType.DataRow Then
-                Dim fromdate As Date = Date.Now.Date.AddDays(-CDbl(txtAdjDays.Value.Trim))
+                Dim fromdate As Date = Date.Now.Date.AddDays(-Val(txtAdjDays.Value))
                 Dim todate1 As Date = Date.Now.Date
                 strFromdate = New GenFunction().GetDateString(fromdate, "dd/MM/yyyy")
                 todate = New GenFunction().GetDateString(todate1, "dd/MM/yyyy")
                 ItemCode = CType(e.Row.FindControl("hidItemCode"), HtmlInputHidden).Value
-                dtBatch = New PharmacyStoreBLL().GetBatches(Session("StoreCounter").ToString.Trim, ItemCode, "")
+                dtBatch = New PharmacyStoreBLL().GetBatches(strStore, ItemCode, "")
                 Dim grdBatch As GridView = DirectCast(e.Row.FindControl("grdBatch"), GridView)
                 If dtBatch.Rows.Count = 0 And hdnExcel.Value = "Y" Then
                     _dtBatch.Clear()
@@ -174,7 +174,7 @@ Public Class PharmacyStore_StoreItemSearch
                     grdBatch.DataSource = dtBatch
                     grdBatch.DataBind()
                 End If
-                dt1 = New PharmacyStoreBLL().GetStockAdjustmentHistory(CStr(Session("StoreCounter")), strFromdate, todate, ItemCode)
+                dt1 = New PharmacyStoreBLL().GetStockAdjustmentHistory(strStore, strFromdate, todate, ItemCode)
                 If Not IsNothing(dt1) Then
                     If dt1.Rows.Count > 0 Then
 
@@ -229,7 +229,7 @@ Public Class PharmacyStore_StoreItemSearch
 
             GetData()
 
-            grdItemwiseSearch.HeaderRow.Visible = False
+            If grdItemwiseSearch.HeaderRow IsNot Nothing Then grdItemwiseSearch.HeaderRow.Visible = False
 
 
             grdItemwiseSearch.Columns(0).Visible = False

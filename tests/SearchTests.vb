@@ -50,6 +50,7 @@ Public Class SearchTests
         Dim browser As New PageClient()
         browser.SignIn(data.Store)
         Assert.Equal({"Adjusted 30 days ago *", "Adjusted 31 days ago", "Adjusted today *", "Never adjusted"}, browser.Search("txtItemName", "adjusted"))
+        Assert.Equal({"Adjusted 30 days ago", "Adjusted 31 days ago", "Adjusted today *", "Never adjusted"}, browser.Search("txtItemName", "adjusted", "txtAdjDays", ""))
     End Sub
 
     <Fact>
