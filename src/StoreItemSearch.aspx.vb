@@ -78,8 +78,8 @@ Public Class PharmacyStore_StoreItemSearch
     Sub GetData()
         Dim _objbo As New ItemWiseSearchBLL
         Dim condition As String = ""
-        Dim dt As New DataTable
-        Dim rowPageSize, totCount As Integer
+        Dim dt As DataTable
+        Dim pageCount As Integer
         Try
             If Len(Trim(txtItemName.Value.Trim)) > 0 Then
                 condition = " And (Upper(Meddesc.Itc_Desc) Like '%" + txtItemName.Value.ToUpper.Replace("'", "''") + "%' Or Upper(Meddesc.Itc_Alias) Like '%" + txtItemName.Value.ToUpper.Replace("'", "''") + "%') "
@@ -124,13 +124,11 @@ Public Class PharmacyStore_StoreItemSearch
                 _genfun.RunScript(Me, "ShowError('Warning','Please enter atleast one search criteria');", True)
             End If
             dt = _objbo.ItemWiseSearch(condition, strStore, "SA")
-            totCount = 0
-            rowPageSize = 0
+            pageCount = 0
             If dt.Rows.Count > 0 Then
-                totCount = dt.Rows.Count
-                rowPageSize = dt.Rows.Count / 15
+                pageCount = dt.Rows.Count / grdItemwiseSearch.PageSize
                 If txtPageNo.Value.Trim <> "" Then
-                    If rowPageSize >= Val(txtPageNo.Value) - 1 Then
+                    If pageCount >= Val(txtPageNo.Value) - 1 Then
                         grdItemwiseSearch.PageIndex = Val(txtPageNo.Value) - 1
                     End If
                 Else
