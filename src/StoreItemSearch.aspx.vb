@@ -145,13 +145,12 @@ Public Class PharmacyStore_StoreItemSearch
         Try
 
             Dim dtBatch As DataTable
-            Dim dt1 As DataTable
+            Dim dtAdjustment As DataTable
             Dim strFromdate, ItemCode, todate As String
             If e.Row.RowType = DataControlRowType.DataRow Then
                 Dim fromdate As Date = Date.Now.Date.AddDays(-Val(txtAdjDays.Value))
-                Dim todate1 As Date = Date.Now.Date
-                strFromdate = New GenFunction().GetDateString(fromdate, "dd/MM/yyyy")
-                todate = New GenFunction().GetDateString(todate1, "dd/MM/yyyy")
+                strFromdate = _genfun.GetDateString(fromdate, "dd/MM/yyyy")
+                todate = _genfun.GetDateString(Date.Now.Date, "dd/MM/yyyy")
                 ItemCode = CType(e.Row.FindControl("hidItemCode"), HtmlInputHidden).Value
                 dtBatch = New PharmacyStoreBLL().GetBatches(strStore, ItemCode, "")
                 Dim grdBatch As GridView = DirectCast(e.Row.FindControl("grdBatch"), GridView)
@@ -172,9 +171,9 @@ Public Class PharmacyStore_StoreItemSearch
                     grdBatch.DataSource = dtBatch
                     grdBatch.DataBind()
                 End If
-                dt1 = New PharmacyStoreBLL().GetStockAdjustmentHistory(strStore, strFromdate, todate, ItemCode)
-                If Not IsNothing(dt1) Then
-                    If dt1.Rows.Count > 0 Then
+                dtAdjustment = New PharmacyStoreBLL().GetStockAdjustmentHistory(strStore, strFromdate, todate, ItemCode)
+                If Not IsNothing(dtAdjustment) Then
+                    If dtAdjustment.Rows.Count > 0 Then
 
                         e.Row.BackColor = System.Drawing.Color.DarkSeaGreen
                     End If
